@@ -264,4 +264,124 @@ Namespace BeltaroWebService
         Function FirmwareUpdateToolBitLockerStatus(ByVal request As CalraVik.BeltaroWebService.FirmwareUpdateToolBitLockerStatusRequest) As CalraVik.BeltaroWebService.FirmwareUpdateToolBitLockerStatusResponse
     End Interface
     
+    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.ServiceModel.MessageContractAttribute(IsWrapped:=false)>  _
+    Public Class FirmwareUpdateToolnteractionRequest
+        
+        <System.ServiceModel.MessageBodyMemberAttribute(Name:="FirmwareUpdateToolnteraction", [Namespace]:="http://tempuri.org/", Order:=0)>  _
+        Public Body As CalraVik.BeltaroWebService.FirmwareUpdateToolnteractionRequestBody
+    End Class
+    
+    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.ServiceModel.MessageContractAttribute(IsWrapped:=false)>  _
+    Public Class FirmwareUpdateToolnteractionResponse
+        
+        <System.ServiceModel.MessageBodyMemberAttribute(Name:="FirmwareUpdateToolnteractionResponse", [Namespace]:="http://tempuri.org/", Order:=0)>  _
+        Public Body As CalraVik.BeltaroWebService.FirmwareUpdateToolnteractionResponseBody
+    End Class
+    
+    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.Runtime.Serialization.DataContractAttribute(Namespace:="http://tempuri.org/")>  _
+    Public Class FirmwareUpdateToolnteractionResponseBody
+        
+        <System.Runtime.Serialization.DataMemberAttribute(Order:=0)>  _
+        Public FirmwareUpdateToolnteractionResult As Boolean
+    End Class
+    
+    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.ServiceModel.MessageContractAttribute(IsWrapped:=false)>  _
+    Public Class FirmwareUpdateToolRestartRequest
+        
+        <System.ServiceModel.MessageBodyMemberAttribute(Name:="FirmwareUpdateToolRestart", [Namespace]:="http://tempuri.org/", Order:=0)>  _
+        Public Body As CalraVik.BeltaroWebService.FirmwareUpdateToolRestartRequestBody
+    End Class
+    
+    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.ServiceModel.MessageContractAttribute(IsWrapped:=false)>  _
+    Public Class FirmwareUpdateToolRestartResponse
+        
+        <System.ServiceModel.MessageBodyMemberAttribute(Name:="FirmwareUpdateToolRestartResponse", [Namespace]:="http://tempuri.org/", Order:=0)>  _
+        Public Body As CalraVik.BeltaroWebService.FirmwareUpdateToolRestartResponseBody
+    End Class
+    
+    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.Runtime.Serialization.DataContractAttribute(Namespace:="http://tempuri.org/")>  _
+    Public Class FirmwareUpdateToolRestartResponseBody
+        
+        <System.Runtime.Serialization.DataMemberAttribute(Order:=0)>  _
+        Public FirmwareUpdateToolRestartResult As Boolean
+    End Class
+    
+    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.ServiceModel.MessageContractAttribute(IsWrapped:=false)>  _
+    Public Class FirmwareUpdateToolCompletedRequest
+        
+        <System.ServiceModel.MessageBodyMemberAttribute(Name:="FirmwareUpdateToolCompleted", [Namespace]:="http://tempuri.org/", Order:=0)>  _
+        Public Body As CalraVik.BeltaroWebService.FirmwareUpdateToolCompletedRequestBody
+    End Class
+    
+    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.ServiceModel.MessageContractAttribute(IsWrapped:=false)>  _
+    Public Class FirmwareUpdateToolCompletedResponse
+        
+        <System.ServiceModel.MessageBodyMemberAttribute(Name:="FirmwareUpdateToolCompletedResponse", [Namespace]:="http://tempuri.org/", Order:=0)>  _
+        Public Body As CalraVik.BeltaroWebService.FirmwareUpdateToolCompletedResponseBody
+    End Class
+    
+    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.Runtime.Serialization.DataContractAttribute(Namespace:="http://tempuri.org/")>  _
+    Public Class FirmwareUpdateToolCompletedResponseBody
+        
+        <System.Runtime.Serialization.DataMemberAttribute(Order:=0)>  _
+        Public FirmwareUpdateToolCompletedResult As Boolean
+    End Class
+    
+    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.ServiceModel.MessageContractAttribute(IsWrapped:=false)>  _
+    Public Class FirmwareUpdateToolBitLockerStatusRequest
+        
+        <System.ServiceModel.MessageBodyMemberAttribute(Name:="FirmwareUpdateToolBitLockerStatus", [Namespace]:="http://tempuri.org/", Order:=0)>  _
+        Public Body As CalraVik.BeltaroWebService.FirmwareUpdateToolBitLockerStatusRequestBody
+    End Class
+    
+    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.ServiceModel.MessageContractAttribute(IsWrapped:=false)>  _
+    Public Class FirmwareUpdateToolBitLockerStatusResponse
+        
+        <System.ServiceModel.MessageBodyMemberAttribute(Name:="FirmwareUpdateToolBitLockerStatusResponse", [Namespace]:="http://tempuri.org/", Order:=0)>  _
+        Public Body As CalraVik.BeltaroWebService.FirmwareUpdateToolBitLockerStatusResponseBody
+    End Class
+    
+    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.Runtime.Serialization.DataContractAttribute(Namespace:="http://tempuri.org/")>  _
+    Public Class FirmwareUpdateToolBitLockerStatusResponseBody
+        
+        <System.Runtime.Serialization.DataMemberAttribute(Order:=0)>  _
+        Public FirmwareUpdateToolBitLockerStatusResult As Boolean
+    End Class
+    
 End Namespace
