@@ -387,7 +387,7 @@ Module Module1
 
     Public Sub Calculate_power_state()
 
-        ' If unplugged from power and then plugged back in - still not getting info update in MySystemPowerStatus.BatteryChargeStatus
+        MySystemPowerStatus = SystemInformation.PowerStatus
 
         ' 1 = Can't Measure
         ' 4 = Battery removed

@@ -2,6 +2,7 @@ Imports CalraVik
 Imports Program = CalraVik.My.MyProject
 
 Public Class EligibilityTests
+    Inherits DeviceTest
 
     <Fact>
     Public Sub Form1NextOffersTheUpdateToAnOldBeltaro820AndRefusesOtherMakers()
