@@ -69,6 +69,7 @@ Public Class Startup
         ' length, which throws.
         If InStr(Command(), "/ProvideFeedback") > 0 Then
             'FIRMWARE UPDATE TOOL POST RESTART DETECTION
+            RunFromDesktopShortcut = True
             SessionID = Mid(Command(), 29, Len(Command()) - 28)
 
             LogFile("")

@@ -4,12 +4,14 @@ Imports Program = CalraVik.My.MyProject
 ''' <summary>
 ''' Runs the program's own code on a device profile, as the start script does: stubs/device.txt
 ''' with the given lines changed, its registry lines loaded into the registry, the scratch folder as
-''' the current folder, the connection check sent through a proxy that is down until Online, and the
-''' screens of an earlier test closed. The web service stand-in, started once, serves all tests.
+''' the device's disk and current folder, cmd on PATH, the connection check sent through a proxy that
+''' is down until Online, and the screens of an earlier test closed. The web service stand-in,
+''' started once, serves all tests.
 ''' </summary>
 Friend Module Device
 
     Friend ReadOnly Scratch As String = Path.Combine(Path.GetTempPath(), "calravik-tests")
+    Friend Const Extracted As String = "C:\ProgramData\Beltaro\BeltaroFirmwareUpdateTool\FirmwareExtracted\"
     Private ReadOnly Started As New List(Of Process)
     Private Service As Process
 
@@ -18,13 +20,20 @@ Friend Module Device
             Dim name As String = line.Split("="c)(0)
             Microsoft.Win32.Registry.SetValue(name.Remove(name.LastIndexOf("."c)), name.Substring(name.LastIndexOf("."c) + 1), line.Substring(name.Length + 1))
         Next
-        For Each screen In GetType(Program.MyForms).GetProperties()
-            screen.SetValue(Program.Forms, Nothing)
-        Next
+        CloseScreens()
         ' The config file is in place beside the program, as after its first start.
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "CalraVik.exe.config"), Program.Application.Info.DirectoryPath & "\CalraVik.exe.config", True)
         GrabSystemInfo()
         Calculate_power_state()
+    End Sub
+
+    ''' <summary>Closes the screens of the program in this process, as before its start.</summary>
+    Friend Sub CloseScreens()
+        For Each screen In GetType(Program.MyForms).GetProperties()
+            screen.SetValue(Program.Forms, Nothing)
+        Next
+        Application.DoEvents()
+        RunFromDesktopShortcut = False
     End Sub
 
     ''' <summary>
@@ -37,14 +46,18 @@ Friend Module Device
             lines.RemoveAll(Function(line) line.Split("="c)(0) = change.Split("="c)(0))
             lines.Add(change)
         Next
-        Directory.CreateDirectory(Scratch)
+        Process.Start("bash", Path.Combine(Root(), "stubs", "disk.sh") & " " & Scratch).WaitForExit()
         Directory.SetCurrentDirectory(Scratch)
         File.WriteAllLines("device.txt", lines)
         File.Delete("reports.txt")
+        File.Delete("cmd.log")
         Environment.SetEnvironmentVariable("CALRAVIK_DEVICE", Path.Combine(Scratch, "device.txt"))
         Environment.SetEnvironmentVariable("ALLUSERSPROFILE", "C:\ProgramData")
         Environment.SetEnvironmentVariable("http_proxy", "http://localhost:50731/")
         Environment.SetEnvironmentVariable("no_proxy", "localhost,127.0.0.1")
+        If Not Environment.GetEnvironmentVariable("PATH").StartsWith(Path.Combine(Root(), "stubs")) Then
+            Environment.SetEnvironmentVariable("PATH", Path.Combine(Root(), "stubs") & ":" & Environment.GetEnvironmentVariable("PATH"))
+        End If
         Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://localhost:9/", True)
         Return lines
     End Function
@@ -62,6 +75,20 @@ Friend Module Device
         button.PerformClick()
     End Sub
 
+    ''' <summary>Lets the screens' timers run for a second.</summary>
+    Friend Sub WaitForTimers()
+        For waited As Integer = 1 To 20
+            Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        Next
+    End Sub
+
+    ''' <summary>Clicks the visible button with that text on the screen of a program copy.</summary>
+    Friend Sub ClickOnScreen(text As String)
+        Process.Start(New ProcessStartInfo("timeout", "90 xdotool search --sync --onlyvisible --name ""^" & text & "$"" mousemove --window %1 5 5 click 1") With
+            {.UseShellExecute = False}).WaitForExit()
+    End Sub
+
     ''' <summary>Points the connection check at the web service stand-in, started on first use.</summary>
     Friend Sub Online()
         If Service Is Nothing Then
@@ -74,11 +101,12 @@ Friend Module Device
         Loop
     End Sub
 
-    ''' <summary>Starts the program in its own process with the given command line.</summary>
-    Friend Sub Run(arguments As String)
+    ''' <summary>Starts a copy of the program in its own process with the given command line.</summary>
+    Friend Function Run(arguments As String) As Process
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "CalraVik.exe.config"), AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c) & "\CalraVik.exe.config", True)
-        Started.Add(Start("CalraVik.exe", arguments))
-    End Sub
+        Run = Start("CalraVik.exe", arguments)
+        Started.Add(Run)
+    End Function
 
     Private Function Start(program As String, arguments As String) As Process
         ' What it prints is read and dropped, so that it never waits on a full pipe.
@@ -114,10 +142,14 @@ Public MustInherit Class DeviceTest
     Implements IDisposable
 
     Public Sub New()
+        ' Under Mono a web service call made on a screen's thread can miss its answer while that
+        ' thread waits, when the screens' synchronization context is installed there.
+        WindowsFormsSynchronizationContext.AutoInstall = False
         Prepare()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        CloseScreens()
         StopAll()
     End Sub
 

@@ -32,4 +32,13 @@ Public Class SessionTests
         Assert.StartsWith("FirmwareUpdateToolnteraction: SessionID=" & SessionID & ";", Assert.Single(Reports()))
     End Sub
 
+    <Fact>
+    Public Sub ExitEndsTheProgramAtOnce()
+        Device.Use()
+        Online()
+        Dim copy As Process = Run("")
+        ClickOnScreen("Exit")
+        Assert.True(copy.WaitForExit(10000))
+    End Sub
+
 End Class

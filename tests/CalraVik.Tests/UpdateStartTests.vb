@@ -29,12 +29,13 @@ Public Class UpdateStartTests
     End Sub
 
     <Fact>
-    Public Sub Form8TellsThatBitLockerStopsTheUpdate()
+    Public Sub ElevatedRestartWithBitLockerOnReportsItAndExitEndsTheProgram()
         Device.Use("Win32_EncryptableVolume.ProtectionStatus=1")
-        Program.Forms.Form8.Show()
-        Assert.Equal("BitLocker protection is turned on for this device. The firmware can't be updated until BitLocker protection is suspended or turned off. Click Exit to close update tool.",
-                     Program.Forms.Form8.Label_WelcomeText.Text)
-        Assert.Equal(AppVer, Program.Forms.Form8.Label_AppVer.Text)
+        Online()
+        Dim copy As Process = Run("/Admin /SessionID=abc")
+        Assert.EndsWith("; BitLockerStatus=Enabled", Assert.Single(Reports(1)))
+        ClickOnScreen("Exit")
+        Assert.True(copy.WaitForExit(10000))
     End Sub
 
 End Class
