@@ -1,7 +1,6 @@
 ' Stand-in for System.Management (WMI), which throws NotImplementedException under Mono.
 ' A query yields one instance of the class named after FROM when the device profile has lines for
 ' that class; its properties and the out values of its Get<Name> methods are the profile's values.
-Imports System.Collections.Generic
 
 Namespace System.Management
 

@@ -22,7 +22,7 @@ Public Class AfterRestartTests
     <Fact>
     Public Sub OfflineAfterRestartRefreshCompletesAndRemovesTheLogonEntry()
         Device.Use()
-        RunFromDesktopShortcut = True
+        RunFromDesktopShortcut = True ' as the /ProvideFeedback start sets it
         Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run", "Beltaro Firmware Update Tool", "CalraVik.exe /ProvideFeedback /SessionID=s10")
         Online()
         Click(Program.Forms.Form7, Program.Forms.Form7.Button_Next)

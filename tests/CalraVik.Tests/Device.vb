@@ -101,9 +101,13 @@ Friend Module Device
         Loop
     End Sub
 
-    ''' <summary>Starts a copy of the program in its own process with the given command line.</summary>
-    Friend Function Run(arguments As String) As Process
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "CalraVik.exe.config"), AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c) & "\CalraVik.exe.config", True)
+    ''' <summary>
+    ''' Starts a copy of the program in its own process with the given command line, with the config
+    ''' file that it looks for beside it in place or, with config False, missing.
+    ''' </summary>
+    Friend Function Run(arguments As String, Optional config As Boolean = True) As Process
+        Dim restored As String = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c) & "\CalraVik.exe.config"
+        If config Then File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "CalraVik.exe.config"), restored, True) Else File.Delete(restored)
         Run = Start("CalraVik.exe", arguments)
         Started.Add(Run)
     End Function
@@ -128,8 +132,9 @@ Friend Module Device
     End Function
 
     Friend Sub StopAll()
+        ' Every copy of the program, those that a copy started itself too.
+        Process.Start("pkill", "-f net48/CalraVik[.]exe").WaitForExit()
         For Each started As Process In Device.Started
-            If Not started.HasExited Then started.Kill()
             started.WaitForExit()
         Next
         Device.Started.Clear()

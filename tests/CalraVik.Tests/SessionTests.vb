@@ -19,6 +19,15 @@ Public Class SessionTests
     End Sub
 
     <Fact>
+    Public Sub MissingConfigIsRestoredAndTheProgramStartsAgain()
+        Device.Use()
+        Online()
+        Run("", config:=False)
+        Assert.StartsWith("FirmwareUpdateToolnteraction: ", Assert.Single(Reports(1)))
+        Assert.True(File.Exists(AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c) & "\CalraVik.exe.config"))
+    End Sub
+
+    <Fact>
     Public Sub WithoutConnectionRefreshGoesOnOnlyOnceTheServiceAnswers()
         Device.Use()
         Program.Forms.Startup.Show()
