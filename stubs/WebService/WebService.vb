@@ -30,7 +30,6 @@ Module WebService
             End If
             Dim bytes As Byte() = Text.Encoding.UTF8.GetBytes(reply)
             context.Response.ContentLength64 = bytes.Length
-            context.Response.KeepAlive = False
             context.Response.OutputStream.Write(bytes, 0, bytes.Length)
             context.Response.Close()
         Loop
