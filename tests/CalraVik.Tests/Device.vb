@@ -18,7 +18,11 @@ Friend Module Device
     Friend Sub Use(ParamArray changes As String())
         For Each line As String In Prepare(changes).Where(Function(l) l.StartsWith("HKEY_"))
             Dim name As String = line.Split("="c)(0)
-            Microsoft.Win32.Registry.SetValue(name.Remove(name.LastIndexOf("."c)), name.Substring(name.LastIndexOf("."c) + 1), line.Substring(name.Length + 1))
+            Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey(name.Substring(19, name.LastIndexOf("."c) - 19))
+                key.SetValue(name.Substring(name.LastIndexOf("."c) + 1), line.Substring(name.Length + 1))
+                ' Mono writes it to disk only seconds later, and a program copy reads it from there.
+                key.Flush()
+            End Using
         Next
         CloseScreens()
         ' The config file is in place beside the program, as after its first start.
