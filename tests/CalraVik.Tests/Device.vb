@@ -18,7 +18,7 @@ Friend Module Device
     Friend Sub Use(ParamArray changes As String())
         For Each line As String In Prepare(changes).Where(Function(l) l.StartsWith("HKEY_"))
             Dim name As String = line.Split("="c)(0)
-            Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey(name.Substring(19, name.LastIndexOf("."c) - 19))
+            Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey(name.Remove(name.LastIndexOf("."c)).Substring("HKEY_LOCAL_MACHINE\".Length))
                 key.SetValue(name.Substring(name.LastIndexOf("."c) + 1), line.Substring(name.Length + 1))
                 ' Mono writes it to disk only seconds later, and a program copy reads it from there.
                 key.Flush()
@@ -151,8 +151,7 @@ Public MustInherit Class DeviceTest
     Implements IDisposable
 
     Public Sub New()
-        ' Under Mono a web service call made on a screen's thread can miss its answer while that
-        ' thread waits, when the screens' synchronization context is installed there.
+        ' As the program's start (My.MyApplication.OnInitialize) does; these tests don't go through it.
         WindowsFormsSynchronizationContext.AutoInstall = False
         Prepare()
     End Sub
