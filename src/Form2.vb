@@ -68,6 +68,12 @@ Public Class Form2
                             System.Threading.Thread.Sleep(200)
                             Form4.Show()
                         End If
+                    Else
+                        'No battery (desktop), nothing to check
+                        UpdateAllowed = True
+                        Me.Hide()
+                        System.Threading.Thread.Sleep(200)
+                        Form4.Show()
                     End If
                 End If
             End If

@@ -393,7 +393,7 @@ Module Module1
         ' 4 = Battery removed
 
         '  Is there a battery present
-        If (MySystemPowerStatus.BatteryChargeStatus = CDbl(BatteryChargeStatus)) Then
+        If (MySystemPowerStatus.BatteryChargeStatus = System.Windows.Forms.BatteryChargeStatus.NoSystemBattery) Then
             Boo_BatteryPresent = False
         Else
             Boo_BatteryPresent = True

@@ -121,8 +121,7 @@ Public Class Startup
                 UpdateRequired = True
                 Calculate_power_state()
 
-                ' With no battery detected, or with a power status that is neither text, no step
-                ' screen opens in this branch.
+                ' With a power status that is neither text, no step screen opens in this branch.
                 If Boo_BatteryPresent Then
                     ' Below 20 percent blocks the update even on mains power, e.g. mains at 15
                     ' percent opens Form3.
@@ -137,6 +136,12 @@ Public Class Startup
                         System.Threading.Thread.Sleep(200)
                         Form4.Show()
                     End If
+                Else
+                    'No battery (desktop), nothing to check
+                    UpdateAllowed = True
+                    Me.Hide()
+                    System.Threading.Thread.Sleep(200)
+                    Form4.Show()
                 End If
 
             End If
