@@ -19,6 +19,9 @@ Public Class Form3
             Button_Next.Text = "Exit"
             Button_Next.Enabled = True
         Else
+            ' Undoes the exit-only state above once the charge is back at 20 percent.
+            Button_Exit.Visible = True
+            Button_Next.Text = "Next"
             Label_WelcomeText.Text = "This device is running on battery power."
             Label3.Text = "To ensure a successful update, connect the device to the wall charger and click on Next."
             ' Without a battery, Next is left as it was, disabled from the designer.

@@ -20,6 +20,10 @@ Public Class InstallTests
         WaitForTimers()
         Assert.Equal("Exit", Program.Forms.Form3.Button_Next.Text)
         Assert.False(Program.Forms.Form3.Button_Exit.Visible)
+        Prepare()
+        WaitForTimers()
+        Assert.Equal("Next", Program.Forms.Form3.Button_Next.Text)
+        Assert.True(Program.Forms.Form3.Button_Exit.Visible)
     End Sub
 
     <Fact>
