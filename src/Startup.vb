@@ -23,14 +23,15 @@ Public Class Startup
 
         If Not My.Computer.FileSystem.FileExists(strPath + "CalraVik.exe.config") Then
 
-            ' Write errors are ignored, and the relaunch below runs either way.
+            ' A write error ends the program, as a relaunched copy would find no file again.
             Try
 
                 System.IO.File.WriteAllBytes(strPath + "CalraVik.exe.config", My.Resources.CalraVik_exe_config)
                 System.IO.File.SetAttributes(strPath + "CalraVik.exe.config", IO.FileAttributes.Hidden)
 
             Catch ex As Exception
-
+                MsgBox("The configuration file could not be restored: " & ex.Message, MsgBoxStyle.Critical, "Configuration File Not Restored")
+                End
             End Try
             ' This process has already loaded its configuration, so the restored file takes effect
             ' only in a new process.

@@ -111,7 +111,7 @@ Friend Module Device
     ''' </summary>
     Friend Function Run(arguments As String, Optional config As Boolean = True) As Process
         Dim restored As String = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c) & "\CalraVik.exe.config"
-        If config Then File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "CalraVik.exe.config"), restored, True) Else File.Delete(restored)
+        If config Then File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "CalraVik.exe.config"), restored, True) Else If File.Exists(restored) Then File.Delete(restored)
         Run = Start("CalraVik.exe", arguments)
         Started.Add(Run)
     End Function

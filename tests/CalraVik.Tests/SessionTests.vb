@@ -24,7 +24,21 @@ Public Class SessionTests
         Online()
         Run("", config:=False)
         Assert.StartsWith("FirmwareUpdateToolnteraction: ", Assert.Single(Reports(1)))
-        Assert.True(File.Exists(AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c) & "\CalraVik.exe.config"))
+        Dim restored As String = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c) & "\CalraVik.exe.config"
+        Assert.True(File.Exists(restored))
+
+        ' A config that can't be written, here a folder in its place, ends the program on a message.
+        StopAll()
+        File.Delete(restored)
+        Directory.CreateDirectory(restored)
+        Try
+            Dim copy As Process = Run("", config:=False)
+            Assert.False(copy.WaitForExit(3000))
+            ClickOnScreen("OK")
+            Assert.True(copy.WaitForExit(10000))
+        Finally
+            Directory.Delete(restored)
+        End Try
     End Sub
 
     <Fact>
