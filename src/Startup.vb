@@ -40,7 +40,8 @@ Public Class Startup
 
             Dim StartApp As New System.Diagnostics.ProcessStartInfo
             StartApp.UseShellExecute = True
-            ' No Arguments are set, so the relaunched copy always takes the new-session branch.
+            ' The relaunched copy gets the same command line, so a restart step and its SessionID carry on.
+            StartApp.Arguments = Command()
             StartApp.WorkingDirectory = System.Environment.CurrentDirectory
             StartApp.FileName = System.Windows.Forms.Application.ExecutablePath
 
