@@ -510,7 +510,8 @@ Module Module1
 
         Application.DoEvents()
 
-        Dim FullString As String = ProgramName & " " & Switches
+        ' The program name is quoted, so that cmd keeps a path with spaces whole.
+        Dim FullString As String = """" & ProgramName & """ " & Switches
 
         ' FileExists checks ProgramName as a path only, with no PATH search. When the file is
         ' missing, a message box is shown and FirmwareUpdateInstalledSuccessfully keeps its
@@ -580,6 +581,7 @@ Module Module1
                 LogFile("Exit code: " & myProcess.ExitCode)
                 FirmwareUpdateInstalledSuccessfully = False
             End If
+            myProcess.Close()
 
         Else
             MsgBox("Program does not exist: " & ProgramName, MsgBoxStyle.Critical, "Program Not Found")
@@ -621,8 +623,8 @@ Module Module1
                 LogFile("")
                 LogFile("")
 
-                '/c followed by the command surrounded by qoutes
-                Dim myProcessStartInfo As New ProcessStartInfo("cmd", "/c """ & FullString & """")
+                '/c followed by the program name in quotes, so that a path with spaces stays whole, and its switches
+                Dim myProcessStartInfo As New ProcessStartInfo("cmd", "/c """ & ProgramName & """ " & Switches)
 
                 ' Hide window?
                 If HideWindow = True Then
@@ -662,6 +664,7 @@ Module Module1
                     LogFile("Run_Process Failure: Return Code: " & myProcess.ExitCode & " Command: " & FullString)
 
                 End If
+                myProcess.Close()
 
             Else
                 'Program does not exits - write an error to the log
