@@ -33,7 +33,9 @@ Public Class Form2
                     Dim proc As Process = Process.Start(processInfo)
                     End
                 Catch ex As Exception
-                    ' This is raised if the user clicks on the No button in the UAC prompt.
+                    ' This is raised if the user clicks on the No button in the UAC prompt; the form
+                    ' hidden above comes back.
+                    Me.Show()
                     Return
                 End Try
                 Application.Exit()

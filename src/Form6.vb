@@ -27,6 +27,7 @@ Public Class Form6
             ' A missing Run key or value throws, and the empty Catch lets the file cleanup go on.
             Dim myKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
             myKey.DeleteValue("Beltaro Firmware Update Tool")
+            myKey.Close()
         Catch ex As Exception
 
         End Try

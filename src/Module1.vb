@@ -55,7 +55,7 @@ Module Module1
     Public SessionID As String = Nothing
 
     ' #######################################################
-    Public FirmwareExtractedLocation As String = LogFileStrValue & "\Beltaro\BeltaroFirmwareUpdateTool\Firmware"
+    Public FirmwareExtractedLocation As String = Environment.GetEnvironmentVariable("ALLUSERSPROFILE") & "\Beltaro\BeltaroFirmwareUpdateTool\Firmware"
 
     ' Used for detection of successful firmware update.
     Public FirmwareUpdateInstalledSuccessfully As Boolean = False
@@ -420,7 +420,7 @@ Module Module1
         Dim fpercentage As Single = PS.BatteryLifePercent
         ' PowerStatus gives the charge as a fraction, so 0.75 becomes "75".
         BatteryLifePercent = CStr(fpercentage * 100)
-        BatteryLifeRemaining = (PS.BatteryLifeRemaining * 60 * 60)
+        BatteryLifeRemaining = PS.BatteryLifeRemaining
         BatteryFullLifetime = PS.BatteryFullLifetime
 
     End Sub
@@ -479,6 +479,7 @@ Module Module1
                 FirmwareUpdateInstalledSuccessfully = False
 
             End If
+            myProcess.Close()
 
         End If
 
