@@ -624,7 +624,7 @@ Module Module1
                 LogFile("")
                 LogFile("")
 
-                '/c followed by the program name in quotes, so that a path with spaces stays whole, and its switches
+                '/c followed by the program name in quotes (a path with spaces stays whole) and its switches
                 Dim myProcessStartInfo As New ProcessStartInfo("cmd", "/c """ & ProgramName & """ " & Switches)
 
                 ' Hide window?
