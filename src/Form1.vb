@@ -64,7 +64,7 @@ Public Class Form1
                 UpdateRequired = True
 
                 Me.Hide()
-                Threading.Thread.Sleep(200)
+                Threading.Thread.Sleep(SleepTimeOutValue)
                 Form2.Show()
                 Exit Sub
 
@@ -225,7 +225,7 @@ Public Class Form1
         End If
         Me.Hide()
         ' Sleep blocks the UI thread for 200 ms between hiding this form and showing Form2.
-        Threading.Thread.Sleep(200)
+        Threading.Thread.Sleep(SleepTimeOutValue)
         Form2.Show()
     End Sub
 

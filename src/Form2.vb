@@ -13,7 +13,7 @@ Public Class Form2
 
                 'Hide splash form if UAC was displayed
                 Me.Hide()
-                System.Threading.Thread.Sleep(200)
+                System.Threading.Thread.Sleep(SleepTimeOutValue)
 
                 'Restart with elevated rights
                 'http://msdn.microsoft.com/en-us/library/vstudio/e7h0tzfy(v=vs.110).aspx
@@ -48,7 +48,7 @@ Public Class Form2
                 If BitLocker_ProtectionStatus = ("Protection On") Then
                     'Bitlocker is present and enabled, inform customer
                     Me.Hide()
-                    System.Threading.Thread.Sleep(200)
+                    System.Threading.Thread.Sleep(SleepTimeOutValue)
                     Form8.Show()
                 Else
                     'Move on to update stage
@@ -62,19 +62,19 @@ Public Class Form2
                         If PowerStatus = "Battery" Or BatteryLifePercent < 20 Then
                             UpdateAllowed = False
                             Me.Hide()
-                            System.Threading.Thread.Sleep(200)
+                            System.Threading.Thread.Sleep(SleepTimeOutValue)
                             Form3.Show()
                         ElseIf PowerStatus = "Mains Power" Then
                             UpdateAllowed = True
                             Me.Hide()
-                            System.Threading.Thread.Sleep(200)
+                            System.Threading.Thread.Sleep(SleepTimeOutValue)
                             Form4.Show()
                         End If
                     Else
                         'No battery (desktop), nothing to check
                         UpdateAllowed = True
                         Me.Hide()
-                        System.Threading.Thread.Sleep(200)
+                        System.Threading.Thread.Sleep(SleepTimeOutValue)
                         Form4.Show()
                     End If
                 End If

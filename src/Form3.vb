@@ -46,7 +46,7 @@ Public Class Form3
             End
         Else
             Me.Hide()
-            Threading.Thread.Sleep(200)
+            Threading.Thread.Sleep(SleepTimeOutValue)
             Form4.Show()
         End If
 

@@ -19,7 +19,7 @@ Public Class Form4
 
     Private Sub Button_Next_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Next.Click
         Me.Hide()
-        System.Threading.Thread.Sleep(200)
+        System.Threading.Thread.Sleep(SleepTimeOutValue)
         My.Forms.Form5.Show()
     End Sub
 

@@ -65,7 +65,7 @@ Public Class Form5
 
             End Try
             Me.Hide()
-            System.Threading.Thread.Sleep(200)
+            System.Threading.Thread.Sleep(SleepTimeOutValue)
         End If
 
         ' In DebugMode nothing is extracted or installed, but every step is still marked green.

@@ -36,7 +36,7 @@ Public Class Startup
             ' This process has already loaded its configuration, so the restored file takes effect
             ' only in a new process.
             Me.Hide()
-            System.Threading.Thread.Sleep(200)
+            System.Threading.Thread.Sleep(SleepTimeOutValue)
 
             Dim StartApp As New System.Diagnostics.ProcessStartInfo
             StartApp.UseShellExecute = True
@@ -115,7 +115,7 @@ Public Class Startup
                 BitLockerStatus = "Enabled"
                 Send_BitLocker_Status()
                 Me.Hide()
-                System.Threading.Thread.Sleep(200)
+                System.Threading.Thread.Sleep(SleepTimeOutValue)
                 Form8.Show()
             Else
                 BitLockerStatus = "Disabled"
@@ -130,19 +130,19 @@ Public Class Startup
                     If (PowerStatus = "Battery" Or BatteryLifePercent < 20) Then
                         UpdateAllowed = False
                         Me.Hide()
-                        System.Threading.Thread.Sleep(200)
+                        System.Threading.Thread.Sleep(SleepTimeOutValue)
                         Form3.Show()
                     ElseIf PowerStatus = "Mains Power" Then
                         UpdateAllowed = True
                         Me.Hide()
-                        System.Threading.Thread.Sleep(200)
+                        System.Threading.Thread.Sleep(SleepTimeOutValue)
                         Form4.Show()
                     End If
                 Else
                     'No battery (desktop), nothing to check
                     UpdateAllowed = True
                     Me.Hide()
-                    System.Threading.Thread.Sleep(200)
+                    System.Threading.Thread.Sleep(SleepTimeOutValue)
                     Form4.Show()
                 End If
 
