@@ -1,5 +1,5 @@
 Public Class Form2
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Exit.Click
+    Private Sub Button_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Exit.Click
         End
     End Sub
 
@@ -86,7 +86,7 @@ Public Class Form2
 
     End Sub
 
-    Private Sub Form2_Load_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Set app version
         Label_AppVer.Text = AppVer
 

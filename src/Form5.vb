@@ -11,7 +11,7 @@ Public Class Form5
         Me.Top = (Screen.PrimaryScreen.WorkingArea.Height - Me.Height) / 2
     End Sub
 
-    Private Sub Button_Next_Click(sender As Object, e As EventArgs) Handles Button_Restart_Windows_Now.Click
+    Private Sub Button_Restart_Windows_Now_Click(sender As Object, e As EventArgs) Handles Button_Restart_Windows_Now.Click
         'Reboot the device
         Run_Process("C:\windows\system32\shutdown.exe", "/r /t 0", True, Me, True)
 
