@@ -228,11 +228,11 @@ Module Module1
 
 
         'query the BIOS information
-        Dim searchprocedure = New ManagementObjectSearcher("root\CIMV2",
+        Dim biosSearcher = New ManagementObjectSearcher("root\CIMV2",
             "SELECT * FROM Win32_BIOS")
         ' DirectCast keeps Nothing when the BIOS reports no serial; a non-string value would
         ' throw.
-        For Each queryobj In searchprocedure.Get()
+        For Each queryobj In biosSearcher.Get()
             'only one object will be returned from the collection
             Dim baseObj As ManagementObject = queryobj
             'get the value from the key - SerialNumber
@@ -318,11 +318,11 @@ Module Module1
     Public Sub Send_Device_Info()
 
         Try
-            Using lwsa As New CalraVik.BeltaroWebService.FirmwareUpdateToolSoapClient
+            Using client As New CalraVik.BeltaroWebService.FirmwareUpdateToolSoapClient
                 ' Every argument comes from module fields, so GrabSystemInfo and
                 ' Calculate_power_state need to have run first, or their fields go out as Nothing.
                 ' Failures of the call are swallowed so that reporting never stops the update.
-                lwsa.FirmwareUpdateToolnteraction(SessionID, ManufacturerName, ModelName, BIOSVendor, BIOSVersion, BIOSReleaseDate, OSBuildNumber, OSProductName, OSReleaseID, ProcessorName, OSArchitecture, InstallDate, SerialNumber, PowerStatus, BatteryLifePercent)
+                client.FirmwareUpdateToolnteraction(SessionID, ManufacturerName, ModelName, BIOSVendor, BIOSVersion, BIOSReleaseDate, OSBuildNumber, OSProductName, OSReleaseID, ProcessorName, OSArchitecture, InstallDate, SerialNumber, PowerStatus, BatteryLifePercent)
             End Using
         Catch ex As Exception
             Exit Try
@@ -337,8 +337,8 @@ Module Module1
     Public Sub Send_Device_Restart_Started()
 
         Try
-            Using lwsa As New CalraVik.BeltaroWebService.FirmwareUpdateToolSoapClient
-                lwsa.FirmwareUpdateToolRestart(SessionID, ManufacturerName, ModelName, SerialNumber, PowerStatus, BatteryLifePercent)
+            Using client As New CalraVik.BeltaroWebService.FirmwareUpdateToolSoapClient
+                client.FirmwareUpdateToolRestart(SessionID, ManufacturerName, ModelName, SerialNumber, PowerStatus, BatteryLifePercent)
             End Using
         Catch ex As Exception
             Exit Try
@@ -353,8 +353,8 @@ Module Module1
     Public Sub Send_Device_Restart_Completed()
 
         Try
-            Using lwsa As New CalraVik.BeltaroWebService.FirmwareUpdateToolSoapClient
-                lwsa.FirmwareUpdateToolCompleted(SessionID, ManufacturerName, ModelName, SerialNumber, PowerStatus, BatteryLifePercent)
+            Using client As New CalraVik.BeltaroWebService.FirmwareUpdateToolSoapClient
+                client.FirmwareUpdateToolCompleted(SessionID, ManufacturerName, ModelName, SerialNumber, PowerStatus, BatteryLifePercent)
             End Using
         Catch ex As Exception
             Exit Try
@@ -369,11 +369,11 @@ Module Module1
     Public Sub Send_BitLocker_Status()
 
         Try
-            Using lwsa As New CalraVik.BeltaroWebService.FirmwareUpdateToolSoapClient
+            Using client As New CalraVik.BeltaroWebService.FirmwareUpdateToolSoapClient
                 ' This sends only BitLockerStatus, a separate field from
                 ' BitLocker_EncryptionMethod and BitLocker_ProtectionStatus, which are the fields
                 ' DetectBitLockerStatus fills.
-                lwsa.FirmwareUpdateToolBitLockerStatus(SessionID, ManufacturerName, ModelName, SerialNumber, BitLockerStatus)
+                client.FirmwareUpdateToolBitLockerStatus(SessionID, ManufacturerName, ModelName, SerialNumber, BitLockerStatus)
             End Using
         Catch ex As Exception
             Exit Try
