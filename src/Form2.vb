@@ -30,7 +30,7 @@ Public Class Form2
                 Try
                     ' Ending right after the start leaves only the elevated copy running, with
                     ' SessionID passed on its command line.
-                    Dim proc As Process = Process.Start(processInfo)
+                    Process.Start(processInfo)
                     End
                 Catch ex As Exception
                     ' This is raised if the user clicks on the No button in the UAC prompt; the form

@@ -2,8 +2,8 @@ Public Class Form4
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' Each tick recentres on the primary screen's working area, undoing any drag by the user.
-        Me.Left = CInt((Screen.PrimaryScreen.WorkingArea.Width - Me.Width) / 2)
-        Me.Top = CInt((Screen.PrimaryScreen.WorkingArea.Height - Me.Height) / 2)
+        Me.Left = (Screen.PrimaryScreen.WorkingArea.Width - Me.Width) / 2
+        Me.Top = (Screen.PrimaryScreen.WorkingArea.Height - Me.Height) / 2
         ' Next tracks the tick box by polling each tick.
         If CheckBox1.Checked = False Then
             Button_Next.Enabled = False

@@ -234,9 +234,8 @@ Module Module1
         ' throw.
         For Each queryobj In biosSearcher.Get()
             'only one object will be returned from the collection
-            Dim baseObj As ManagementObject = queryobj
             'get the value from the key - SerialNumber
-            SerialNumber = DirectCast(baseObj("serialnumber"), String)
+            SerialNumber = DirectCast(queryobj("serialnumber"), String)
         Next
 
     End Sub
@@ -279,13 +278,9 @@ Module Module1
         slockStatus(0) = "Unlocked"
         slockStatus(1) = "Locked"
 
-        Dim bstrComputer As String
-        bstrComputer = "."
-
         ' The query runs when the For Each enumerates it, which is outside the Try, so a failure
         ' to open this namespace or run the query reaches the caller.
-        Dim objWMIService = New ManagementObjectSearcher("\\" & bstrComputer &
-                                                         "\root\CIMV2\Security\MicrosoftVolumeEncryption", "SELECT * FROM Win32_EncryptableVolume")
+        Dim objWMIService = New ManagementObjectSearcher("\\.\root\CIMV2\Security\MicrosoftVolumeEncryption", "SELECT * FROM Win32_EncryptableVolume")
         For Each obj As ManagementObject In objWMIService.Get()
             Try
                 ' Only the C: volume is read and logged.
@@ -413,15 +408,10 @@ Module Module1
         End If
 
         ' How much full and how much time left
-        ' Create New Powerstatus object
-        Dim PS As PowerStatus = SystemInformation.PowerStatus
-
-        ' Get Values
-        Dim fpercentage As Single = PS.BatteryLifePercent
         ' PowerStatus gives the charge as a fraction, so 0.75 becomes "75".
-        BatteryLifePercent = CStr(fpercentage * 100)
-        BatteryLifeRemaining = PS.BatteryLifeRemaining
-        BatteryFullLifetime = PS.BatteryFullLifetime
+        BatteryLifePercent = CStr(MySystemPowerStatus.BatteryLifePercent * 100)
+        BatteryLifeRemaining = MySystemPowerStatus.BatteryLifeRemaining
+        BatteryFullLifetime = MySystemPowerStatus.BatteryFullLifetime
 
     End Sub
 

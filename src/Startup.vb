@@ -48,7 +48,7 @@ Public Class Startup
             Try
                 ' End stops this process at once. If Start throws, Application.Exit and End below
                 ' still stop it.
-                Dim newProc As Process = Process.Start(StartApp)
+                Process.Start(StartApp)
                 End
             Catch exError As Exception
 
