@@ -29,7 +29,6 @@ Module Module1
     Public BatteryFullLifetime As String
     Public BatteryLifePercent As String
     Public BatteryLifeRemaining As Integer
-    Public BatteryChargeStatus As String
 
     'Main program variables
     Public Const SleepTimeOutValue As Integer = 200
